@@ -1,4 +1,3 @@
-<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public NotInheritable Class MainForm
     Inherits System.Windows.Forms.Form
 

@@ -68,11 +68,11 @@ Partial Public NotInheritable Class MainForm
         End If
 
         If _isFixRunning Then
-            Dim closeDialog As DialogForm = New DialogForm()
-            TextBinder.anx(closeDialog.LA, TextResources.Ii, TextBinder.ann)
-            TextBinder.anx(closeDialog.Lm, TextResources.Il, TextBinder.ans)
-            TextBinder.anx(closeDialog.Ln, TextResources.Ik, TextBinder.ans)
-            TextBinder.anx(closeDialog.Lp, TextResources.[In], TextBinder.ans)
+            Dim closeDialog As ChoiceForm = New ChoiceForm()
+            TextBinder.anx(closeDialog.DisplayLabel, TextResources.Ii, TextBinder.ann)
+            TextBinder.anx(closeDialog.Option1Link, TextResources.Il, TextBinder.ans)
+            TextBinder.anx(closeDialog.Option2Link, TextResources.Ik, TextBinder.ans)
+            TextBinder.anx(closeDialog.Option3Link, TextResources.[In], TextBinder.ans)
             ' The timer gets alv before the dialog and alw on the paths that stay open. The path
             ' that goes on to BuildStatusReport does not get alw.
             ComponentBinder.amk(RefreshTimer, ComponentBinder.alv)
@@ -80,7 +80,7 @@ Partial Public NotInheritable Class MainForm
 
             ' Dialog results 2, 3 and 0 keep the window open. Any other value falls through to
             ' BuildStatusReport.
-            If closeDialog.LQ = 2 Then
+            If closeDialog.SelectedOption = 2 Then
                 CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)
                 ' The flag is cleared on every path that keeps the window open, so a later close
                 ' must again come from the close button.
@@ -89,7 +89,7 @@ Partial Public NotInheritable Class MainForm
                 Exit Sub
             End If
 
-            If closeDialog.LQ = 3 Or closeDialog.LQ = 0 Then
+            If closeDialog.SelectedOption = 3 Or closeDialog.SelectedOption = 0 Then
                 CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)
                 _exitRequested = False
                 ComponentBinder.amk(RefreshTimer, ComponentBinder.alw)
@@ -102,14 +102,14 @@ Partial Public NotInheritable Class MainForm
         End If
 
         If _isAnimating Then
-            Dim closeDialog As DialogForm = New DialogForm()
-            TextBinder.anx(closeDialog.LA, TextResources.Im, TextBinder.ann)
-            TextBinder.anx(closeDialog.Lm, TextResources.Ip, TextBinder.ans)
-            TextBinder.anx(closeDialog.Ln, TextResources.Io, TextBinder.ans)
-            TextBinder.anx(closeDialog.Lp, TextResources.Ib, TextBinder.ans)
+            Dim closeDialog As ChoiceForm = New ChoiceForm()
+            TextBinder.anx(closeDialog.DisplayLabel, TextResources.Im, TextBinder.ann)
+            TextBinder.anx(closeDialog.Option1Link, TextResources.Ip, TextBinder.ans)
+            TextBinder.anx(closeDialog.Option2Link, TextResources.Io, TextBinder.ans)
+            TextBinder.anx(closeDialog.Option3Link, TextResources.Ib, TextBinder.ans)
             closeDialog.ShowDialog()
 
-            If closeDialog.LQ = 2 Then
+            If closeDialog.SelectedOption = 2 Then
                 CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)
                 _exitRequested = False
                 ' Only result 2 during an animation sets _closingHandled. Results 3 and 0 leave it
@@ -118,7 +118,7 @@ Partial Public NotInheritable Class MainForm
                 Exit Sub
             End If
 
-            If closeDialog.LQ = 3 Or closeDialog.LQ = 0 Then
+            If closeDialog.SelectedOption = 3 Or closeDialog.SelectedOption = 0 Then
                 CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)
                 _exitRequested = False
                 Exit Sub
@@ -130,6 +130,13 @@ Partial Public NotInheritable Class MainForm
 
         CloseDialogHelper.alp(TrayIcon, False, CloseDialogHelper.alf)
         BuildStatusReport()
+    End Sub
+
+    ''' <summary>
+    ''' Ends the program at once, so nothing still on the stack, such as a running repair, goes on.
+    ''' </summary>
+    Private Sub BuildStatusReport()
+        End
     End Sub
 
     Private Sub OnMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)

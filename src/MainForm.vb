@@ -52,11 +52,7 @@ Partial Public NotInheritable Class MainForm
     ''' </summary>
     Friend WithEvents _notifyIcon As System.Windows.Forms.NotifyIcon
     Friend WithEvents _contextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _showMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _fixNowMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _exitMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _enableMonitorMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _detailPanel35 As System.Windows.Forms.Panel
     Friend WithEvents _detailLabel12 As System.Windows.Forms.Label
     Friend WithEvents _detailPanel36 As System.Windows.Forms.Panel
@@ -68,12 +64,9 @@ Partial Public NotInheritable Class MainForm
     ''' Because this timer ticks on the UI thread, a slow network check inside its handler freezes
     ''' the window and the tray menu. No further tick arrives until the handler returns.
     ''' </summary>
-    Friend WithEvents _monitoringTimer As System.Windows.Forms.Timer
     Friend WithEvents _detailLabel27 As System.Windows.Forms.Label
     Friend WithEvents _detailLabel28 As System.Windows.Forms.Label
     Friend WithEvents _detailPanel13 As System.Windows.Forms.Panel
-    Friend WithEvents _fixNotifyTimer As System.Windows.Forms.Timer
-    Friend WithEvents _timer1 As System.Windows.Forms.Timer
     ''' <summary>
     ''' BackgroundWorker raises DoWork on a thread-pool thread, so code there must not touch any
     ''' control on this form. ProgressChanged and RunWorkerCompleted come back on the UI thread only
@@ -81,8 +74,6 @@ Partial Public NotInheritable Class MainForm
     ''' </summary>
     Friend WithEvents _backgroundWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents _detailLabel17 As System.Windows.Forms.Label
-    Friend WithEvents _linkLabel4 As System.Windows.Forms.LinkLabel
-    Friend WithEvents _linkLabel6 As System.Windows.Forms.LinkLabel
     Friend WithEvents _detailPanel15 As System.Windows.Forms.Panel
     Friend WithEvents _detailPanel16 As System.Windows.Forms.Panel
     Friend WithEvents _detailPanel8 As System.Windows.Forms.Panel
@@ -125,45 +116,26 @@ Partial Public NotInheritable Class MainForm
     Friend WithEvents _keepAliveCmdAnimator As System.Windows.Forms.Timer
     Friend WithEvents _keepAliveAnimatPause As System.Windows.Forms.Timer
     Friend WithEvents _label3 As System.Windows.Forms.Label
-    Friend WithEvents _label15 As System.Windows.Forms.Label
     Friend WithEvents _textBox As System.Windows.Forms.TextBox
     Friend WithEvents _panel2 As System.Windows.Forms.Panel
-    Friend WithEvents _label16 As System.Windows.Forms.Label
     Friend WithEvents _panel4 As System.Windows.Forms.Panel
     Friend WithEvents _dashboardPanel9 As DoubleBufferedPanel
     Friend WithEvents _label58 As System.Windows.Forms.Label
-    Friend WithEvents _label30 As System.Windows.Forms.Label
-    Friend WithEvents _label29 As System.Windows.Forms.Label
     Friend WithEvents _label59 As System.Windows.Forms.Label
-    Friend WithEvents _configPanel As DoubleBufferedPanel
-    Friend WithEvents _helpLink As System.Windows.Forms.LinkLabel
-    Friend WithEvents _linkLabel5 As System.Windows.Forms.LinkLabel
-    Friend WithEvents _contactLink As System.Windows.Forms.LinkLabel
-    Friend WithEvents _forumLink As System.Windows.Forms.LinkLabel
     Friend WithEvents _linkLabel20 As System.Windows.Forms.LinkLabel
-    Friend WithEvents _docsLink As System.Windows.Forms.LinkLabel
-    Friend WithEvents _linkLabel22 As System.Windows.Forms.LinkLabel
     Friend WithEvents _linkLabel23 As System.Windows.Forms.LinkLabel
-    Friend WithEvents _label25 As System.Windows.Forms.Label
-    Friend WithEvents _logoPicture As System.Windows.Forms.PictureBox
-    Friend WithEvents _label26 As System.Windows.Forms.Label
     Friend WithEvents _fixerPage As DoubleBufferedPanel
     Friend WithEvents _dashboardPicture1 As DoubleBufferedPictureBox
     Friend WithEvents _dashboardPanel6 As DoubleBufferedPanel
-    Friend WithEvents _actionPanel As DoubleBufferedPanel
     Friend WithEvents _dashboardLabel8 As DoubleBufferedLabel
     Friend WithEvents _dashboardLabel9 As DoubleBufferedLabel
     Friend WithEvents _dashboardLabel10 As DoubleBufferedLabel
     Friend WithEvents _dashboardPicture3 As DoubleBufferedPictureBox
     Friend WithEvents _dashboardPanel5 As DoubleBufferedPanel
-    Friend WithEvents _counterLabel As DoubleBufferedLabel
     Friend WithEvents _dashboardLabel6 As DoubleBufferedLabel
     Friend WithEvents _dashboardLabel5 As DoubleBufferedLabel
     Friend WithEvents _dashboardLabel15 As DoubleBufferedLabel
-    Friend WithEvents _bannerPicture As DoubleBufferedPictureBox
-    Friend WithEvents _contentPanel2 As System.Windows.Forms.Panel
     Friend WithEvents _label4 As System.Windows.Forms.Label
-    Friend WithEvents _footerPanel As System.Windows.Forms.Panel
 
     ' DRAG AND MOVE PROPERTIES
     Private _isDragging2 As Boolean
@@ -191,6 +163,10 @@ Partial Public NotInheritable Class MainForm
 
     Private _isKeepAliveRunning As Boolean
     Public IsBusy As Boolean
+    ''' <summary>
+    ''' PopupForm clears it as it closes.
+    ''' </summary>
+    Public cmd As Boolean
     Private _isEnabled As Boolean
     Private _isLoadingComplete As Boolean
     Private _state As SplashForm

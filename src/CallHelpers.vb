@@ -1,0 +1,136 @@
+''' <summary>
+''' Each helper below holds its operations as Shared delegates; a call hands the target, and the
+''' value where there is one, to the operation and returns what it gives.
+''' </summary>
+Public MustInherit Class CallHelper
+    Public Shared Sub Invoke(ByVal operation As Action)
+        operation()
+    End Sub
+
+    Public Shared Function Invoke(Of TResult)(ByVal operation As Func(Of TResult)) As TResult
+        Return operation()
+    End Function
+
+    Public Shared Sub Invoke(Of T)(ByVal target As T, ByVal operation As Action(Of T))
+        operation(target)
+    End Sub
+
+    Public Shared Function Invoke(Of T, TResult)(ByVal target As T, ByVal operation As Func(Of T, TResult)) As TResult
+        Return operation(target)
+    End Function
+
+    Public Shared Sub Invoke(Of T, TValue)(ByVal target As T, ByVal value As TValue, ByVal operation As Action(Of T, TValue))
+        operation(target, value)
+    End Sub
+End Class
+
+Friend NotInheritable Class CloseReasonHelper
+    Inherits CallHelper
+    Public Shared ate As Func(Of FormClosingEventArgs, CloseReason) = Function(e) e.CloseReason
+
+    Public Shared Function atf(ByVal e As FormClosingEventArgs, ByVal operation As Func(Of FormClosingEventArgs, CloseReason)) As CloseReason
+        Return Invoke(e, operation)
+    End Function
+End Class
+
+Friend NotInheritable Class CloseDialogHelper
+    Inherits CallHelper
+    Public Shared alf As Action(Of NotifyIcon, Boolean) = Sub(icon, visible) icon.Visible = visible
+    Public Shared alg As Action(Of FormClosingEventArgs, Boolean) = Sub(e, cancel) e.Cancel = cancel
+
+    Public Shared Sub alp(Of T)(ByVal target As T, ByVal value As Boolean, ByVal operation As Action(Of T, Boolean))
+        Invoke(target, value, operation)
+    End Sub
+End Class
+
+Friend NotInheritable Class TextBinder
+    Inherits CallHelper
+    Public Shared ann As Action(Of Label, String) = Sub(label, text) label.Text = text
+    Public Shared ans As Action(Of LinkLabel, String) = Sub(link, text) link.Text = text
+    Public Shared anr As Action(Of ToolStripMenuItem, String) = Sub(item, text) item.Text = text
+
+    Public Shared Sub anx(Of T)(ByVal target As T, ByVal text As String, ByVal operation As Action(Of T, String))
+        Invoke(target, text, operation)
+    End Sub
+End Class
+
+Friend NotInheritable Class ComponentBinder
+    Inherits CallHelper
+    Public Shared alv As Action(Of Timer) = Sub(timer) timer.Stop()
+    Public Shared alw As Action(Of Timer) = Sub(timer) timer.Start()
+    Public Shared alx As Action(Of ToolStripMenuItem) = Sub(item) item.PerformClick()
+
+    Public Shared Sub amk(Of T)(ByVal target As T, ByVal operation As Action(Of T))
+        Invoke(target, operation)
+    End Sub
+End Class
+
+Friend NotInheritable Class MouseButtonHelper
+    Inherits CallHelper
+    Public Shared atg As Func(Of MouseEventArgs, MouseButtons) = Function(e) e.Button
+
+    Public Shared Function ath(ByVal e As MouseEventArgs, ByVal operation As Func(Of MouseEventArgs, MouseButtons)) As MouseButtons
+        Return Invoke(e, operation)
+    End Function
+End Class
+
+Friend NotInheritable Class TimerHelper
+    Inherits CallHelper
+    Public Shared StopTimer As Action(Of Timer) = Sub(timer) timer.Stop()
+    Public Shared StartTimer As Action(Of Timer) = Sub(timer) timer.Start()
+    Public Shared StartStopwatch As Action(Of Stopwatch) = Sub(watch) watch.Start()
+    Public Shared ResetStopwatch As Action(Of Stopwatch) = Sub(watch) watch.Reset()
+    Public Shared KillProcess As Action(Of Process) = Sub(process) process.Kill()
+End Class
+
+Friend NotInheritable Class LabelHelper
+    Inherits CallHelper
+    Public Shared SetText As Action(Of Label, String) = Sub(label, text) label.Text = text
+    Public Shared SetFileName As Action(Of ProcessStartInfo, String) = Sub(info, fileName) info.FileName = fileName
+    Public Shared SetArguments As Action(Of ProcessStartInfo, String) = Sub(info, arguments) info.Arguments = arguments
+End Class
+
+Friend NotInheritable Class ProcessFactory
+    Inherits CallHelper
+    Public Shared NewProcess As Func(Of Process) = Function() New Process()
+End Class
+
+Friend NotInheritable Class StopwatchFactory
+    Inherits CallHelper
+    Public Shared NewStopwatch As Func(Of Stopwatch) = Function() New Stopwatch()
+End Class
+
+Friend NotInheritable Class StartInfoFactory
+    Inherits CallHelper
+    Public Shared GetStartInfo As Func(Of Process, ProcessStartInfo) = Function(process) process.StartInfo
+End Class
+
+Friend NotInheritable Class WindowStyleHelper
+    Inherits CallHelper
+    Public Shared SetWindowStyle As Action(Of ProcessStartInfo, ProcessWindowStyle) = Sub(info, style) info.WindowStyle = style
+End Class
+
+Friend NotInheritable Class ProcessHelper
+    Inherits CallHelper
+    Public Shared StartProcess As Func(Of Process, Boolean) = Function(process) process.Start()
+    Public Shared HasExited As Func(Of Process, Boolean) = Function(process) process.HasExited
+End Class
+
+Friend NotInheritable Class StopwatchHelper
+    Inherits CallHelper
+    Public Shared ElapsedMilliseconds As Func(Of Stopwatch, Long) = Function(watch) watch.ElapsedMilliseconds
+End Class
+
+Friend NotInheritable Class TrayIconHelper
+    Inherits CallHelper
+    Public Shared SetIcon As Action(Of NotifyIcon, Icon) = Sub(icon, image) icon.Icon = image
+End Class
+
+''' <summary>
+''' StatusReady lets the window handle its waiting messages, so it keeps answering while a repair
+''' step runs.
+''' </summary>
+Friend NotInheritable Class StatusTag
+    Inherits CallHelper
+    Public Shared StatusReady As Action = AddressOf Application.DoEvents
+End Class

@@ -1,0 +1,2 @@
+Friend NotInheritable Class Device
+End Class

@@ -1,0 +1,2 @@
+Friend NotInheritable Class MonitorStatus
+End Class
