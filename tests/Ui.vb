@@ -1,0 +1,72 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+''' <summary>
+''' Runs every test's window code on one thread, as the program has one UI thread, and raises the
+''' clicks that a user would give.
+''' </summary>
+Module Ui
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private ReadOnly Worker As Thread = StartWorker()
+
+    Private Function StartWorker() As Thread
+        Dim t As New Thread(Sub()
+                                For Each job In Work.GetConsumingEnumerable()
+                                    job()
+                                Next
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        Return t
+    End Function
+
+    Public Sub Run(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Using done As New ManualResetEventSlim()
+            Work.Add(Sub()
+                         Try
+                             body()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Raises a control's click as a mouse click would; a LinkLabel gets LinkClicked.
+    ''' </summary>
+    Public Sub Click(ByVal control As Control)
+        Dim link = TryCast(control, LinkLabel)
+        If link Is Nothing Then
+            Invoke(control, "OnClick", EventArgs.Empty)
+        Else
+            Invoke(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+        End If
+    End Sub
+
+    Public Sub Invoke(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>
+    ''' Once the next ChoiceForm is up, clicks the control that pick names on it.
+    ''' </summary>
+    Public Sub AnswerChoice(ByVal pick As Func(Of ChoiceForm, Control))
+        Dim poll As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler poll.Tick, Sub()
+                                  Dim dialog = Application.OpenForms.OfType(Of ChoiceForm)().FirstOrDefault()
+                                  If dialog Is Nothing OrElse Not dialog.Visible Then Return
+                                  poll.Dispose()
+                                  Click(pick(dialog))
+                              End Sub
+        poll.Start()
+    End Sub
+End Module
