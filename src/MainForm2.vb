@@ -7,7 +7,7 @@ Public NotInheritable Class MainForm2
         InitializeComponent()
     End Sub
 
-    Private Sub CmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdExit.Click
         Me.Close()
     End Sub
 

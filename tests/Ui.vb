@@ -41,19 +41,43 @@ Module Ui
     End Sub
 
     ''' <summary>
+    ''' Runs body on the main window as the program makes it (My.Forms' MainForm), shown, and lets
+    ''' that window go afterwards.
+    ''' </summary>
+    Public Sub WithMainForm(ByVal body As Action(Of MainForm))
+        Run(Sub()
+                Dim form = Global.___zalroto.My.MyProject.Forms.MainForm
+                form.Show()
+                Try
+                    body(form)
+                Finally
+                    Global.___zalroto.My.MyProject.Forms.MainForm = Nothing
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Raises a control's click as a mouse click would; a LinkLabel gets LinkClicked.
     ''' </summary>
     Public Sub Click(ByVal control As Control)
         Dim link = TryCast(control, LinkLabel)
         If link Is Nothing Then
-            Invoke(control, "OnClick", EventArgs.Empty)
+            CallHidden(control, "OnClick", EventArgs.Empty)
         Else
-            Invoke(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+            CallHidden(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
         End If
     End Sub
 
-    Public Sub Invoke(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    Public Function CallHidden(ByVal target As Object, ByVal method As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, args)
+    End Function
+
+    Public Function Field(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
+    End Function
+
+    Public Sub SetField(ByVal target As Object, ByVal name As String, ByVal value As Object)
+        target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(target, value)
     End Sub
 
     ''' <summary>
