@@ -205,6 +205,11 @@ Partial Class MainForm
         AddHandler Me.ExitPanel.MouseEnter, AddressOf Me.OnPanelMouseEnter
         AddHandler Me.ExitPanel.MouseLeave, AddressOf Me.OnPanelMouseLeave
         AddHandler Me.ExitMenuItem.Click, AddressOf Me.OnCloseButtonClick
+        ' The click's mouse capture is let go first, so the tray menu answers while the repair runs.
+        AddHandler Me.ActionPanel.Click, Sub()
+                                             Me.ActionPanel.Capture = False
+                                             Me.UpdateMonitorState()
+                                         End Sub
         AddHandler Me.ShowMenuItem.Click, Sub() Me.Show()
         AddHandler Me.AboutMenuItem.Click, Sub() Global.___zalroto.MainForm2.Show()
     End Sub

@@ -1,0 +1,53 @@
+Imports System.IO
+Imports Resources = ___zalroto.My.Resources.Resources
+
+Public Class RepairTests
+    ''' <summary>
+    ''' J2: with the stand-in commands found, a click on ActionPanel runs the four steps to success.
+    ''' </summary>
+    <Fact>
+    Public Sub ActionPanelRunsTheRepairToSuccess()
+        RunFrom(Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs")),
+                Sub(form)
+                    Ui.Click(form.ActionPanel)
+                    Assert.Equal(100, form.TrayMenu2.Value)
+                    Assert.Equal(TextResources.SuccessTitleText, form.TitleLabel2.Text)
+                    Assert.Equal(TextResources.SuccessDetailText, form.PathLabel.Text)
+                    Assert.Same(Resources.icon_monitor_refresh, form.ContentPanel.BackgroundImage)
+                    Assert.Same(Ui.Field(form, "_pausedIcon"), form.TrayIcon.Icon)
+                    Assert.False(Ui.Field(form, "_isAnimating"))
+                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' J2: a step whose command cannot start ends the repair in the error state.
+    ''' </summary>
+    <Fact>
+    Public Sub RepairWhoseCommandCannotStartEndsInError()
+        RunFrom(Path.GetTempPath(),
+                Sub(form)
+                    Ui.Click(form.ActionPanel)
+                    Assert.Equal(0, form.TrayMenu2.Value)
+                    Assert.Equal(TextResources.ErrorTitleText, form.TitleLabel2.Text)
+                    Assert.Equal(TextResources.ErrorDetailText, form.PathLabel.Text)
+                    Assert.Same(Resources.icon_monitor_error, form.ContentPanel.BackgroundImage)
+                    Assert.False(Ui.Field(form, "_isAnimating"))
+                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs body with folder as both the working directory and the PATH that the steps search.
+    ''' </summary>
+    Private Shared Sub RunFrom(ByVal folder As String, ByVal body As Action(Of MainForm))
+        Dim oldFolder = Environment.CurrentDirectory
+        Dim oldPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.CurrentDirectory = folder
+        Environment.SetEnvironmentVariable("PATH", folder)
+        Try
+            Ui.WithMainForm(body)
+        Finally
+            Environment.CurrentDirectory = oldFolder
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+        End Try
+    End Sub
+End Class
