@@ -16,7 +16,7 @@ Partial Public NotInheritable Class PopupForm
         ' Runs on every tick, including the one that closes the form.
         Module1.TweenAlphaLeft(Module1.TweenTarget)
     End Sub
-    Private Sub cmd_exit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_exit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_exit.MouseEnter
         Dim efb As Panel
         efb = cmd_exit
         efb.SuspendLayout()
@@ -24,7 +24,7 @@ Partial Public NotInheritable Class PopupForm
         efb.ResumeLayout()
     End Sub
 
-    Private Sub cmd_exit_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_exit_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_exit.MouseLeave
         Dim efb As Panel
         efb = cmd_exit
         efb.SuspendLayout()
@@ -38,17 +38,17 @@ Partial Public NotInheritable Class PopupForm
 
     Private counter As Integer
 
-    Private Sub cmd_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_exit.Click
         timeoutt.Stop()
         fadeout.Start()
     End Sub
 
-    Private Sub timeoutt_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub timeoutt_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timeoutt.Tick
         timeoutt.Stop()
         fadeout.Start()
     End Sub
 
-    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         timeoutt.Stop()
         fadeout.Start()
     End Sub
