@@ -45,7 +45,7 @@ End Class
 
 Friend NotInheritable Class TextBinder
     Inherits CallHelper
-    Public Shared ann As Action(Of Label, String) = Sub(label, text) label.Text = text
+    Public Shared ann As Action(Of Label, String) = LabelHelper.SetText
     Public Shared ans As Action(Of LinkLabel, String) = Sub(link, text) link.Text = text
     Public Shared anr As Action(Of ToolStripMenuItem, String) = Sub(item, text) item.Text = text
 
@@ -56,8 +56,8 @@ End Class
 
 Friend NotInheritable Class ComponentBinder
     Inherits CallHelper
-    Public Shared alv As Action(Of Timer) = Sub(timer) timer.Stop()
-    Public Shared alw As Action(Of Timer) = Sub(timer) timer.Start()
+    Public Shared alv As Action(Of Timer) = TimerHelper.StopTimer
+    Public Shared alw As Action(Of Timer) = TimerHelper.StartTimer
     Public Shared alx As Action(Of ToolStripMenuItem) = Sub(item) item.PerformClick()
 
     Public Shared Sub amk(Of T)(ByVal target As T, ByVal operation As Action(Of T))
