@@ -136,6 +136,8 @@ Partial Public NotInheritable Class MainForm
     ''' Ends the program at once, so nothing still on the stack, such as a running repair, goes on.
     ''' </summary>
     Private Sub BuildStatusReport()
+        ' The tray icon is taken away first: under Mono a still-shown icon's finalizer fails as the program ends.
+        CloseDialogHelper.alp(TrayIcon, False, CloseDialogHelper.alf)
         End
     End Sub
 
