@@ -77,6 +77,7 @@ Partial Public NotInheritable Class MainForm
             ' that goes on to BuildStatusReport does not get alw.
             ComponentBinder.amk(RefreshTimer, ComponentBinder.alv)
             closeDialog.ShowDialog()
+            closeDialog.Dispose()
 
             ' Dialog results 2, 3 and 0 keep the window open. Any other value falls through to
             ' BuildStatusReport.
@@ -108,6 +109,7 @@ Partial Public NotInheritable Class MainForm
             TextBinder.anx(closeDialog.Option2Link, TextResources.Io, TextBinder.ans)
             TextBinder.anx(closeDialog.Option3Link, TextResources.Ib, TextBinder.ans)
             closeDialog.ShowDialog()
+            closeDialog.Dispose()
 
             If closeDialog.SelectedOption = 2 Then
                 CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)

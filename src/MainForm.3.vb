@@ -107,6 +107,7 @@ Partial Public NotInheritable Class MainForm
             ' code is never read, so a command that fails but exits still lets the next step
             ' start.
             If ProcessHelper.Invoke(step1Process, ProcessHelper.HasExited) Then
+                step1Process.Dispose()
                 ' Step 2
                 Dim step2Process As Process = ProcessFactory.Invoke(ProcessFactory.NewProcess)
                 ' The stopwatch is reset before the restart so this step gets its own full two
@@ -168,6 +169,7 @@ Partial Public NotInheritable Class MainForm
 
                 ' As with step 1, only exit is checked, not success.
                 If ProcessHelper.Invoke(step2Process, ProcessHelper.HasExited) Then
+                    step2Process.Dispose()
                     ' Step 3
                     Dim step3Process As Process = ProcessFactory.Invoke(ProcessFactory.NewProcess)
                     TimerHelper.Invoke(sw, TimerHelper.ResetStopwatch)
@@ -229,6 +231,7 @@ Partial Public NotInheritable Class MainForm
 
                     ' Exit is the only condition checked before step 4 starts.
                     If ProcessHelper.Invoke(step3Process, ProcessHelper.HasExited) Then
+                        step3Process.Dispose()
                         ' Step 4
                         Dim step4Process As Process = ProcessFactory.Invoke(ProcessFactory.NewProcess)
                         TimerHelper.Invoke(sw, TimerHelper.ResetStopwatch)
@@ -289,6 +292,7 @@ Partial Public NotInheritable Class MainForm
                         ' Success is reported only after all four commands have exited within
                         ' their limits. None of their exit codes affects this.
                         If ProcessHelper.Invoke(step4Process, ProcessHelper.HasExited) Then
+                            step4Process.Dispose()
                             ' All steps done
                             TrayMenu2.SetProgress(100, False)
                             LabelHelper.Invoke(TitleLabel2, TextResources.SuccessTitleText, LabelHelper.SetText)

@@ -40,6 +40,7 @@ Partial Class MainForm2
         Me.Panel1.BackgroundImage = Global.___zalroto.My.Resources.Resources.about_back
         Me.Panel1.Controls.Add(Me.CmdExit)
         Me.Panel1.Controls.Add(Me.Label2)
+        Me.Panel1.Controls.Add(Me.Label5)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"

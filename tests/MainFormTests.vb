@@ -86,6 +86,7 @@ Public Class MainFormTests
                             form.AboutMenuItem.PerformClick()
                             Dim about = Application.OpenForms.OfType(Of MainForm2)().Single()
                             Assert.True(about.Visible)
+                            Assert.All({about.CmdExit, about.Label5}, Sub(c) Assert.Same(about, c.FindForm()))
                             Ui.Click(about.CmdExit)
                             Assert.True(about.IsDisposed)
                         End Sub)
