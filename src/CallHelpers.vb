@@ -26,52 +26,29 @@ End Class
 
 Friend NotInheritable Class CloseReasonHelper
     Inherits CallHelper
-    Public Shared ate As Func(Of FormClosingEventArgs, CloseReason) = Function(e) e.CloseReason
-
-    Public Shared Function atf(ByVal e As FormClosingEventArgs, ByVal operation As Func(Of FormClosingEventArgs, CloseReason)) As CloseReason
-        Return Invoke(e, operation)
-    End Function
+    Public Shared GetCloseReason As Func(Of FormClosingEventArgs, CloseReason) = Function(e) e.CloseReason
 End Class
 
 Friend NotInheritable Class CloseDialogHelper
     Inherits CallHelper
-    Public Shared alf As Action(Of NotifyIcon, Boolean) = Sub(icon, visible) icon.Visible = visible
-    Public Shared alg As Action(Of FormClosingEventArgs, Boolean) = Sub(e, cancel) e.Cancel = cancel
-
-    Public Shared Sub alp(Of T)(ByVal target As T, ByVal value As Boolean, ByVal operation As Action(Of T, Boolean))
-        Invoke(target, value, operation)
-    End Sub
+    Public Shared SetVisible As Action(Of NotifyIcon, Boolean) = Sub(icon, visible) icon.Visible = visible
+    Public Shared SetCancel As Action(Of FormClosingEventArgs, Boolean) = Sub(e, cancel) e.Cancel = cancel
 End Class
 
 Friend NotInheritable Class TextBinder
     Inherits CallHelper
-    Public Shared ann As Action(Of Label, String) = LabelHelper.SetText
-    Public Shared ans As Action(Of LinkLabel, String) = Sub(link, text) link.Text = text
-    Public Shared anr As Action(Of ToolStripMenuItem, String) = Sub(item, text) item.Text = text
-
-    Public Shared Sub anx(Of T)(ByVal target As T, ByVal text As String, ByVal operation As Action(Of T, String))
-        Invoke(target, text, operation)
-    End Sub
+    Public Shared SetLinkText As Action(Of LinkLabel, String) = Sub(link, text) link.Text = text
+    Public Shared SetMenuItemText As Action(Of ToolStripMenuItem, String) = Sub(item, text) item.Text = text
 End Class
 
 Friend NotInheritable Class ComponentBinder
     Inherits CallHelper
-    Public Shared alv As Action(Of Timer) = TimerHelper.StopTimer
-    Public Shared alw As Action(Of Timer) = TimerHelper.StartTimer
-    Public Shared alx As Action(Of ToolStripMenuItem) = Sub(item) item.PerformClick()
-
-    Public Shared Sub amk(Of T)(ByVal target As T, ByVal operation As Action(Of T))
-        Invoke(target, operation)
-    End Sub
+    Public Shared PerformClick As Action(Of ToolStripMenuItem) = Sub(item) item.PerformClick()
 End Class
 
 Friend NotInheritable Class MouseButtonHelper
     Inherits CallHelper
-    Public Shared atg As Func(Of MouseEventArgs, MouseButtons) = Function(e) e.Button
-
-    Public Shared Function ath(ByVal e As MouseEventArgs, ByVal operation As Func(Of MouseEventArgs, MouseButtons)) As MouseButtons
-        Return Invoke(e, operation)
-    End Function
+    Public Shared GetButton As Func(Of MouseEventArgs, MouseButtons) = Function(e) e.Button
 End Class
 
 Friend NotInheritable Class TimerHelper

@@ -54,8 +54,8 @@ Partial Public NotInheritable Class MainForm
     Private Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
         ' Shutdown is checked first so that Windows shutting down never waits on the exit flag or
         ' a confirmation dialog.
-        If CloseReasonHelper.atf(e, CloseReasonHelper.ate) = CloseReason.WindowsShutDown Then
-            CloseDialogHelper.alp(TrayIcon, False, CloseDialogHelper.alf)
+        If CloseReasonHelper.Invoke(e, CloseReasonHelper.GetCloseReason) = CloseReason.WindowsShutDown Then
+            CloseDialogHelper.Invoke(TrayIcon, False, CloseDialogHelper.SetVisible)
             BuildStatusReport()
             Exit Sub
         End If
@@ -63,38 +63,38 @@ Partial Public NotInheritable Class MainForm
         ' Any close not started by the close button stops here and never reaches the confirmation
         ' dialogs, so the flag must be set before Close is called.
         If Not _exitRequested Then
-            CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)
+            CloseDialogHelper.Invoke(e, True, CloseDialogHelper.SetCancel)
             Exit Sub
         End If
 
         If _isFixRunning Then
             Dim closeDialog As ChoiceForm = New ChoiceForm()
-            TextBinder.anx(closeDialog.DisplayLabel, TextResources.Ii, TextBinder.ann)
-            TextBinder.anx(closeDialog.Option1Link, TextResources.Il, TextBinder.ans)
-            TextBinder.anx(closeDialog.Option2Link, TextResources.Ik, TextBinder.ans)
-            TextBinder.anx(closeDialog.Option3Link, TextResources.[In], TextBinder.ans)
-            ' The timer gets alv before the dialog and alw on the paths that stay open. The path
-            ' that goes on to BuildStatusReport does not get alw.
-            ComponentBinder.amk(RefreshTimer, ComponentBinder.alv)
+            LabelHelper.Invoke(closeDialog.DisplayLabel, TextResources.Ii, LabelHelper.SetText)
+            TextBinder.Invoke(closeDialog.Option1Link, TextResources.Il, TextBinder.SetLinkText)
+            TextBinder.Invoke(closeDialog.Option2Link, TextResources.Ik, TextBinder.SetLinkText)
+            TextBinder.Invoke(closeDialog.Option3Link, TextResources.[In], TextBinder.SetLinkText)
+            ' The timer is stopped before the dialog and started again on the paths that stay open.
+            ' The path that goes on to BuildStatusReport does not start it again.
+            TimerHelper.Invoke(RefreshTimer, TimerHelper.StopTimer)
             closeDialog.ShowDialog()
             closeDialog.Dispose()
 
             ' Dialog results 2, 3 and 0 keep the window open. Any other value falls through to
             ' BuildStatusReport.
             If closeDialog.SelectedOption = 2 Then
-                CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)
+                CloseDialogHelper.Invoke(e, True, CloseDialogHelper.SetCancel)
                 ' The flag is cleared on every path that keeps the window open, so a later close
                 ' must again come from the close button.
                 _exitRequested = False
-                ComponentBinder.amk(RefreshTimer, ComponentBinder.alw)
+                TimerHelper.Invoke(RefreshTimer, TimerHelper.StartTimer)
                 Exit Sub
             End If
 
             If closeDialog.SelectedOption = 3 Or closeDialog.SelectedOption = 0 Then
-                CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)
+                CloseDialogHelper.Invoke(e, True, CloseDialogHelper.SetCancel)
                 _exitRequested = False
-                ComponentBinder.amk(RefreshTimer, ComponentBinder.alw)
-                ComponentBinder.amk(ShowMenuItem, ComponentBinder.alx)
+                TimerHelper.Invoke(RefreshTimer, TimerHelper.StartTimer)
+                ComponentBinder.Invoke(ShowMenuItem, ComponentBinder.PerformClick)
                 Exit Sub
             End If
 
@@ -104,15 +104,15 @@ Partial Public NotInheritable Class MainForm
 
         If _isAnimating Then
             Dim closeDialog As ChoiceForm = New ChoiceForm()
-            TextBinder.anx(closeDialog.DisplayLabel, TextResources.Im, TextBinder.ann)
-            TextBinder.anx(closeDialog.Option1Link, TextResources.Ip, TextBinder.ans)
-            TextBinder.anx(closeDialog.Option2Link, TextResources.Io, TextBinder.ans)
-            TextBinder.anx(closeDialog.Option3Link, TextResources.Ib, TextBinder.ans)
+            LabelHelper.Invoke(closeDialog.DisplayLabel, TextResources.Im, LabelHelper.SetText)
+            TextBinder.Invoke(closeDialog.Option1Link, TextResources.Ip, TextBinder.SetLinkText)
+            TextBinder.Invoke(closeDialog.Option2Link, TextResources.Io, TextBinder.SetLinkText)
+            TextBinder.Invoke(closeDialog.Option3Link, TextResources.Ib, TextBinder.SetLinkText)
             closeDialog.ShowDialog()
             closeDialog.Dispose()
 
             If closeDialog.SelectedOption = 2 Then
-                CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)
+                CloseDialogHelper.Invoke(e, True, CloseDialogHelper.SetCancel)
                 _exitRequested = False
                 ' Only result 2 during an animation sets _closingHandled. Results 3 and 0 leave it
                 ' as it was.
@@ -121,7 +121,7 @@ Partial Public NotInheritable Class MainForm
             End If
 
             If closeDialog.SelectedOption = 3 Or closeDialog.SelectedOption = 0 Then
-                CloseDialogHelper.alp(e, True, CloseDialogHelper.alg)
+                CloseDialogHelper.Invoke(e, True, CloseDialogHelper.SetCancel)
                 _exitRequested = False
                 Exit Sub
             End If
@@ -130,7 +130,7 @@ Partial Public NotInheritable Class MainForm
             Exit Sub
         End If
 
-        CloseDialogHelper.alp(TrayIcon, False, CloseDialogHelper.alf)
+        CloseDialogHelper.Invoke(TrayIcon, False, CloseDialogHelper.SetVisible)
         BuildStatusReport()
     End Sub
 
@@ -139,13 +139,13 @@ Partial Public NotInheritable Class MainForm
     ''' </summary>
     Private Sub BuildStatusReport()
         ' The tray icon is taken away first: under Mono a still-shown icon's finalizer fails as the program ends.
-        CloseDialogHelper.alp(TrayIcon, False, CloseDialogHelper.alf)
+        CloseDialogHelper.Invoke(TrayIcon, False, CloseDialogHelper.SetVisible)
         End
     End Sub
 
     Private Sub OnMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' Only the left button resets the drag flag.
-        If MouseButtonHelper.ath(e, MouseButtonHelper.atg) <> MouseButtons.Left Then Exit Sub
+        If MouseButtonHelper.Invoke(e, MouseButtonHelper.GetButton) <> MouseButtons.Left Then Exit Sub
         _isDragging2 = False
     End Sub
 
@@ -157,7 +157,7 @@ Partial Public NotInheritable Class MainForm
 
 
     Private Sub OnMinimizeToTray(ByVal sender As Object, ByVal e As EventArgs)
-        TextBinder.anx(ShowMenuItem, TextResources.HW, TextBinder.anr)
+        TextBinder.Invoke(ShowMenuItem, TextResources.HW, TextBinder.SetMenuItemText)
         _isDragging = False
         ' Hide does not raise FormClosing, so going to the tray skips the confirmation logic.
         Me.Hide()
