@@ -104,10 +104,10 @@ Friend NotInheritable Class TrayIconHelper
 End Class
 
 ''' <summary>
-''' StatusReady lets the window handle its waiting messages, so it keeps answering while a repair
+''' DoEvents lets the window handle its waiting messages, so it keeps answering while a repair
 ''' step runs.
 ''' </summary>
 Friend NotInheritable Class StatusTag
     Inherits CallHelper
-    Public Shared StatusReady As Action = AddressOf Application.DoEvents
+    Public Shared DoEvents As Action = AddressOf Application.DoEvents
 End Class

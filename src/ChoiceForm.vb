@@ -37,7 +37,7 @@ Public NotInheritable Class ChoiceForm
 
     End Sub
 
-    Private Sub Form5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ChoiceForm_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Select Case e.Button
             Case Windows.Forms.MouseButtons.Left
                 m_canDrag = False

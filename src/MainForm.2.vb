@@ -21,7 +21,7 @@ Partial Public Class MainForm
     Friend WithEvents StatusLabel2 As Label
     Friend WithEvents LogoPicture As PictureBox
     Friend WithEvents TitleLabel2 As Label
-    Friend WithEvents TrayMenu2 As DelayScheduler
+    Friend WithEvents RepairProgressBar As DelayScheduler
     Friend WithEvents FixerPanel As DoubleBufferedPanel
     Friend WithEvents FirstPicture As DoubleBufferedPictureBox
     Friend WithEvents ResultPanel As DoubleBufferedPanel
@@ -56,7 +56,7 @@ Partial Public NotInheritable Class MainForm
         ' a confirmation dialog.
         If CloseReasonHelper.Invoke(e, CloseReasonHelper.GetCloseReason) = CloseReason.WindowsShutDown Then
             CloseDialogHelper.Invoke(TrayIcon, False, CloseDialogHelper.SetVisible)
-            BuildStatusReport()
+            EndProgram()
             Exit Sub
         End If
 
@@ -74,13 +74,13 @@ Partial Public NotInheritable Class MainForm
             TextBinder.Invoke(closeDialog.Option2Link, TextResources.Ik, TextBinder.SetLinkText)
             TextBinder.Invoke(closeDialog.Option3Link, TextResources.[In], TextBinder.SetLinkText)
             ' The timer is stopped before the dialog and started again on the paths that stay open.
-            ' The path that goes on to BuildStatusReport does not start it again.
+            ' The path that goes on to EndProgram does not start it again.
             TimerHelper.Invoke(RefreshTimer, TimerHelper.StopTimer)
             closeDialog.ShowDialog()
             closeDialog.Dispose()
 
             ' Dialog results 2, 3 and 0 keep the window open. Any other value falls through to
-            ' BuildStatusReport.
+            ' EndProgram.
             If closeDialog.SelectedOption = 2 Then
                 CloseDialogHelper.Invoke(e, True, CloseDialogHelper.SetCancel)
                 ' The flag is cleared on every path that keeps the window open, so a later close
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class MainForm
                 Exit Sub
             End If
 
-            BuildStatusReport()
+            EndProgram()
             Exit Sub
         End If
 
@@ -126,18 +126,18 @@ Partial Public NotInheritable Class MainForm
                 Exit Sub
             End If
 
-            BuildStatusReport()
+            EndProgram()
             Exit Sub
         End If
 
         CloseDialogHelper.Invoke(TrayIcon, False, CloseDialogHelper.SetVisible)
-        BuildStatusReport()
+        EndProgram()
     End Sub
 
     ''' <summary>
     ''' Ends the program at once, so nothing still on the stack, such as a running repair, goes on.
     ''' </summary>
-    Private Sub BuildStatusReport()
+    Private Sub EndProgram()
         ' The tray icon is taken away first: under Mono a still-shown icon's finalizer fails as the program ends.
         CloseDialogHelper.Invoke(TrayIcon, False, CloseDialogHelper.SetVisible)
         End

@@ -9,7 +9,7 @@ Partial Public NotInheritable Class MainForm
     ''' exited, one has run past its limit, or an exception is thrown. Each step may take up to
     ''' 120000 ms, so the call can block for about 480000 ms (8 minutes) in the worst case.
     ''' </summary>
-    Private Sub UpdateMonitorState(Optional ByVal o As Boolean = True)
+    Private Sub RunRepair(Optional ByVal o As Boolean = True)
         ' RefreshTimer is stopped and PollTimer started for the duration of the run. Every exit
         ' path stops PollTimer again and restarts RefreshTimer only when _isFixRunning is set.
         TimerHelper.Invoke(RefreshTimer, TimerHelper.StopTimer)
@@ -19,7 +19,7 @@ Partial Public NotInheritable Class MainForm
         ' and the final fall-through, sets it back to false.
         _isAnimating = True
         Try
-            TrayMenu2.SetProgress(0, False)
+            RepairProgressBar.SetProgress(0, False)
             LabelHelper.Invoke(TitleLabel2, TextResources.StartingTitleText, LabelHelper.SetText)
             ' The limit applies to each step on its own, not to the whole run, because the
             ' stopwatch is reset before every step. 120000 ms is two minutes.
@@ -32,7 +32,7 @@ Partial Public NotInheritable Class MainForm
             TimerHelper.Invoke(sw, TimerHelper.StartStopwatch)
             ' Progress rises by 20 at the start of each step (20, 40, 60, 80) and reaches 100 only
             ' after the fourth command exits. Any error puts it back to 0.
-            TrayMenu2.SetProgress(20, False)
+            RepairProgressBar.SetProgress(20, False)
             LabelHelper.Invoke(TitleLabel2, TextResources.WorkingTitleText, LabelHelper.SetText)
             ' The file name and arguments go on this step's own start info before Start, which
             ' uses them.
@@ -54,7 +54,7 @@ Partial Public NotInheritable Class MainForm
                     ' step therefore always ends the run as an error.
                     Try
                         TimerHelper.Invoke(step1Process, TimerHelper.KillProcess)
-                        TrayMenu2.SetProgress(0, False)
+                        RepairProgressBar.SetProgress(0, False)
                         LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
                         LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
                         ContentPanel.BackgroundImage = My.Resources.icon_monitor_error
@@ -80,7 +80,7 @@ Partial Public NotInheritable Class MainForm
                         End If
                         Return
                     Catch ex As Exception
-                        TrayMenu2.SetProgress(0, False)
+                        RepairProgressBar.SetProgress(0, False)
                         LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
                         LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
                         ContentPanel.BackgroundImage = My.Resources.icon_monitor_error
@@ -100,7 +100,7 @@ Partial Public NotInheritable Class MainForm
                         Return
                     End Try
                 End If
-                StatusTag.Invoke(StatusTag.StatusReady)
+                StatusTag.Invoke(StatusTag.DoEvents)
             Loop
 
             ' The loop above ends only once the process has exited, so this check holds. The exit
@@ -114,7 +114,7 @@ Partial Public NotInheritable Class MainForm
                 ' minutes.
                 TimerHelper.Invoke(sw, TimerHelper.ResetStopwatch)
                 TimerHelper.Invoke(sw, TimerHelper.StartStopwatch)
-                TrayMenu2.SetProgress(40, False)
+                RepairProgressBar.SetProgress(40, False)
                 LabelHelper.Invoke(TitleLabel2, TextResources.WorkingTitleText, LabelHelper.SetText)
                 LabelHelper.Invoke(StartInfoFactory.Invoke(step2Process, StartInfoFactory.GetStartInfo), StringTable.Decode("VO\PQYVX"), LabelHelper.SetFileName)
                 LabelHelper.Invoke(StartInfoFactory.Invoke(step2Process, StartInfoFactory.GetStartInfo), StringTable.Decode(ChrW(16) & "MZQZH"), LabelHelper.SetArguments)
@@ -125,7 +125,7 @@ Partial Public NotInheritable Class MainForm
                     If StopwatchHelper.Invoke(sw, StopwatchHelper.ElapsedMilliseconds) > timeout Then
                         Try
                             TimerHelper.Invoke(step2Process, TimerHelper.KillProcess)
-                            TrayMenu2.SetProgress(0, False)
+                            RepairProgressBar.SetProgress(0, False)
                             LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
                             LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
                             ContentPanel.BackgroundImage = My.Resources.icon_monitor_error
@@ -144,7 +144,7 @@ Partial Public NotInheritable Class MainForm
                             End If
                             Return
                         Catch ex As Exception
-                            TrayMenu2.SetProgress(0, False)
+                            RepairProgressBar.SetProgress(0, False)
                             LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
                             LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
                             ContentPanel.BackgroundImage = My.Resources.icon_monitor_error
@@ -164,7 +164,7 @@ Partial Public NotInheritable Class MainForm
                             Return
                         End Try
                     End If
-                    StatusTag.Invoke(StatusTag.StatusReady)
+                    StatusTag.Invoke(StatusTag.DoEvents)
                 Loop
 
                 ' As with step 1, only exit is checked, not success.
@@ -174,7 +174,7 @@ Partial Public NotInheritable Class MainForm
                     Dim step3Process As Process = ProcessFactory.Invoke(ProcessFactory.NewProcess)
                     TimerHelper.Invoke(sw, TimerHelper.ResetStopwatch)
                     TimerHelper.Invoke(sw, TimerHelper.StartStopwatch)
-                    TrayMenu2.SetProgress(60, False)
+                    RepairProgressBar.SetProgress(60, False)
                     LabelHelper.Invoke(TitleLabel2, TextResources.WorkingTitleText, LabelHelper.SetText)
                     ' Steps 3 and 4 run a different executable from steps 1 and 2. Each pair uses
                     ' the same decoded file name.
@@ -187,7 +187,7 @@ Partial Public NotInheritable Class MainForm
                         If StopwatchHelper.Invoke(sw, StopwatchHelper.ElapsedMilliseconds) > timeout Then
                             Try
                                 TimerHelper.Invoke(step3Process, TimerHelper.KillProcess)
-                                TrayMenu2.SetProgress(0, False)
+                                RepairProgressBar.SetProgress(0, False)
                                 LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
                                 LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
                                 ContentPanel.BackgroundImage = My.Resources.icon_monitor_error
@@ -206,7 +206,7 @@ Partial Public NotInheritable Class MainForm
                                 End If
                                 Return
                             Catch ex As Exception
-                                TrayMenu2.SetProgress(0, False)
+                                RepairProgressBar.SetProgress(0, False)
                                 LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
                                 LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
                                 ContentPanel.BackgroundImage = My.Resources.icon_monitor_error
@@ -226,7 +226,7 @@ Partial Public NotInheritable Class MainForm
                                 Return
                             End Try
                         End If
-                        StatusTag.Invoke(StatusTag.StatusReady)
+                        StatusTag.Invoke(StatusTag.DoEvents)
                     Loop
 
                     ' Exit is the only condition checked before step 4 starts.
@@ -236,7 +236,7 @@ Partial Public NotInheritable Class MainForm
                         Dim step4Process As Process = ProcessFactory.Invoke(ProcessFactory.NewProcess)
                         TimerHelper.Invoke(sw, TimerHelper.ResetStopwatch)
                         TimerHelper.Invoke(sw, TimerHelper.StartStopwatch)
-                        TrayMenu2.SetProgress(80, False)
+                        RepairProgressBar.SetProgress(80, False)
                         LabelHelper.Invoke(TitleLabel2, TextResources.WorkingTitleText, LabelHelper.SetText)
                         LabelHelper.Invoke(StartInfoFactory.Invoke(step4Process, StartInfoFactory.GetStartInfo), StringTable.Decode("QZKLW"), LabelHelper.SetFileName)
                         LabelHelper.Invoke(StartInfoFactory.Invoke(step4Process, StartInfoFactory.GetStartInfo), StringTable.Decode("VQK" & ChrW(31) & "VO" & ChrW(31) & "MZLZK" & ChrW(17) & "SPX"), LabelHelper.SetArguments)
@@ -247,7 +247,7 @@ Partial Public NotInheritable Class MainForm
                             If StopwatchHelper.Invoke(sw, StopwatchHelper.ElapsedMilliseconds) > timeout Then
                                 Try
                                     TimerHelper.Invoke(step4Process, TimerHelper.KillProcess)
-                                    TrayMenu2.SetProgress(0, False)
+                                    RepairProgressBar.SetProgress(0, False)
                                     LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
                                     LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
                                     ContentPanel.BackgroundImage = My.Resources.icon_monitor_error
@@ -266,7 +266,7 @@ Partial Public NotInheritable Class MainForm
                                     End If
                                     Return
                                 Catch ex As Exception
-                                    TrayMenu2.SetProgress(0, False)
+                                    RepairProgressBar.SetProgress(0, False)
                                     LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
                                     LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
                                     ContentPanel.BackgroundImage = My.Resources.icon_monitor_error
@@ -286,7 +286,7 @@ Partial Public NotInheritable Class MainForm
                                     Return
                                 End Try
                             End If
-                            StatusTag.Invoke(StatusTag.StatusReady)
+                            StatusTag.Invoke(StatusTag.DoEvents)
                         Loop
 
                         ' Success is reported only after all four commands have exited within
@@ -294,7 +294,7 @@ Partial Public NotInheritable Class MainForm
                         If ProcessHelper.Invoke(step4Process, ProcessHelper.HasExited) Then
                             step4Process.Dispose()
                             ' All steps done
-                            TrayMenu2.SetProgress(100, False)
+                            RepairProgressBar.SetProgress(100, False)
                             LabelHelper.Invoke(TitleLabel2, TextResources.SuccessTitleText, LabelHelper.SetText)
                             LabelHelper.Invoke(PathLabel, TextResources.SuccessDetailText, LabelHelper.SetText)
                             ' The success state uses the refresh image, and the error paths use
@@ -322,7 +322,7 @@ Partial Public NotInheritable Class MainForm
             ' Any exception raised while creating, configuring or starting a process, or while
             ' updating the window, ends the whole run here in the error state. Steps after the
             ' failing one never start.
-            TrayMenu2.SetProgress(0, False)
+            RepairProgressBar.SetProgress(0, False)
             LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
             LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
             ContentPanel.BackgroundImage = My.Resources.icon_monitor_error
@@ -344,7 +344,7 @@ Partial Public NotInheritable Class MainForm
 
         ' This is reached only when one of the exit checks after a loop comes out false, so the
         ' run is reported as an error.
-        TrayMenu2.SetProgress(0, False)
+        RepairProgressBar.SetProgress(0, False)
         LabelHelper.Invoke(TitleLabel2, TextResources.ErrorTitleText, LabelHelper.SetText)
         LabelHelper.Invoke(PathLabel, TextResources.ErrorDetailText, LabelHelper.SetText)
         ContentPanel.BackgroundImage = My.Resources.icon_monitor_error

@@ -87,7 +87,7 @@ Partial Class MainForm
         Me.ContentPanel = New System.Windows.Forms.Panel()
         Me.TitleLabel2 = New System.Windows.Forms.Label()
         Me.PathLabel = New System.Windows.Forms.Label()
-        Me.TrayMenu2 = New DelayScheduler()
+        Me.RepairProgressBar = New DelayScheduler()
         Me.ActionPanel = New DoubleBufferedPanel()
         Me.ExitPanel = New System.Windows.Forms.Panel()
         Me.TrayIcon = New System.Windows.Forms.NotifyIcon(Me._components)
@@ -130,12 +130,12 @@ Partial Class MainForm
         Me.PathLabel.Size = New System.Drawing.Size(284, 32)
         Me.PathLabel.TabIndex = 2
         '
-        'TrayMenu2
+        'RepairProgressBar
         '
-        Me.TrayMenu2.Location = New System.Drawing.Point(20, 132)
-        Me.TrayMenu2.Name = "TrayMenu2"
-        Me.TrayMenu2.Size = New System.Drawing.Size(360, 16)
-        Me.TrayMenu2.TabIndex = 3
+        Me.RepairProgressBar.Location = New System.Drawing.Point(20, 132)
+        Me.RepairProgressBar.Name = "RepairProgressBar"
+        Me.RepairProgressBar.Size = New System.Drawing.Size(360, 16)
+        Me.RepairProgressBar.TabIndex = 3
         '
         'ActionPanel
         '
@@ -189,7 +189,7 @@ Partial Class MainForm
         Me.ClientSize = New System.Drawing.Size(400, 224)
         Me.Controls.Add(Me.ExitPanel)
         Me.Controls.Add(Me.ActionPanel)
-        Me.Controls.Add(Me.TrayMenu2)
+        Me.Controls.Add(Me.RepairProgressBar)
         Me.Controls.Add(Me.PathLabel)
         Me.Controls.Add(Me.TitleLabel2)
         Me.Controls.Add(Me.ContentPanel)
@@ -208,7 +208,7 @@ Partial Class MainForm
         ' The click's mouse capture is let go first, so the tray menu answers while the repair runs.
         AddHandler Me.ActionPanel.Click, Sub()
                                              Me.ActionPanel.Capture = False
-                                             Me.UpdateMonitorState()
+                                             Me.RunRepair()
                                          End Sub
         AddHandler Me.ShowMenuItem.Click, Sub() Me.Show()
         AddHandler Me.AboutMenuItem.Click, Sub() Global.___zalroto.MainForm2.Show()

@@ -10,7 +10,7 @@ Public Class MainFormTests
                             Dim app = Global.___zalroto.My.MyProject.Application
                             Ui.CallHidden(app, "OnCreateMainForm")
                             Assert.Same(form, app.GetType().GetProperty("MainForm", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(app))
-                            For Each control As Control In {form.ContentPanel, form.TitleLabel2, form.PathLabel, form.TrayMenu2, form.ActionPanel, form.ExitPanel}
+                            For Each control As Control In {form.ContentPanel, form.TitleLabel2, form.PathLabel, form.RepairProgressBar, form.ActionPanel, form.ExitPanel}
                                 Assert.Same(form, control.Parent)
                                 Assert.True(control.Visible)
                             Next

@@ -10,7 +10,7 @@ Public Class RepairTests
         RunFrom(Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs")),
                 Sub(form)
                     Ui.Click(form.ActionPanel)
-                    Assert.Equal(100, form.TrayMenu2.Value)
+                    Assert.Equal(100, form.RepairProgressBar.Value)
                     Assert.Equal(TextResources.SuccessTitleText, form.TitleLabel2.Text)
                     Assert.Equal(TextResources.SuccessDetailText, form.PathLabel.Text)
                     Assert.Same(Resources.icon_monitor_refresh, form.ContentPanel.BackgroundImage)
@@ -27,7 +27,7 @@ Public Class RepairTests
         RunFrom(Path.GetTempPath(),
                 Sub(form)
                     Ui.Click(form.ActionPanel)
-                    Assert.Equal(0, form.TrayMenu2.Value)
+                    Assert.Equal(0, form.RepairProgressBar.Value)
                     Assert.Equal(TextResources.ErrorTitleText, form.TitleLabel2.Text)
                     Assert.Equal(TextResources.ErrorDetailText, form.PathLabel.Text)
                     Assert.Same(Resources.icon_monitor_error, form.ContentPanel.BackgroundImage)
