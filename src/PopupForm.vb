@@ -17,19 +17,15 @@ Partial Public NotInheritable Class PopupForm
         Module1.TweenAlphaLeft(Module1.TweenTarget)
     End Sub
     Private Sub cmd_exit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_exit.MouseEnter
-        Dim efb As Panel
-        efb = cmd_exit
-        efb.SuspendLayout()
-        efb.BackgroundImage = My.Resources.closecmdover
-        efb.ResumeLayout()
+        cmd_exit.SuspendLayout()
+        cmd_exit.BackgroundImage = My.Resources.closecmdover
+        cmd_exit.ResumeLayout()
     End Sub
 
     Private Sub cmd_exit_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_exit.MouseLeave
-        Dim efb As Panel
-        efb = cmd_exit
-        efb.SuspendLayout()
-        efb.BackgroundImage = My.Resources.closecmdnormal
-        efb.ResumeLayout()
+        cmd_exit.SuspendLayout()
+        cmd_exit.BackgroundImage = My.Resources.closecmdnormal
+        cmd_exit.ResumeLayout()
     End Sub
 
     Private Sub cmd_exit_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
