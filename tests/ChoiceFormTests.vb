@@ -1,6 +1,6 @@
 Public Class ChoiceFormTests
     ''' <summary>
-    ''' J6: each link answers with its number and closes the dialog; the close button answers 0.
+    ''' Each link answers with its number and closes the dialog; the close button answers 0.
     ''' </summary>
     <Theory>
     <InlineData("Option1Link", 1)>

@@ -2,7 +2,7 @@ Imports Resources = ___zalroto.My.Resources.Resources
 
 Public Class MainFormTests
     ''' <summary>
-    ''' J1: the program's main window holds its controls, and its tray icon shows with its menu.
+    ''' The program's main window holds its controls, and its tray icon shows with its menu.
     ''' </summary>
     <Fact>
     Public Sub StartShowsTheWindowAndTheTrayIcon()
@@ -22,7 +22,7 @@ Public Class MainFormTests
     End Sub
 
     ''' <summary>
-    ''' J3: ExitPanel hides the window to the tray and renames Show; Show brings the window back.
+    ''' ExitPanel hides the window to the tray and renames Show; Show brings the window back.
     ''' </summary>
     <Fact>
     Public Sub ExitPanelHidesToTrayAndShowBringsTheWindowBack()
@@ -41,7 +41,7 @@ Public Class MainFormTests
     End Sub
 
     ''' <summary>
-    ''' J4: a close that did not come through the tray's Exit is refused.
+    ''' A close that did not come through the tray's Exit is refused.
     ''' </summary>
     <Fact>
     Public Sub CloseNotFromExitIsCancelled()
@@ -53,7 +53,7 @@ Public Class MainFormTests
     End Sub
 
     ''' <summary>
-    ''' J4: during a repair, Exit asks first; answers 2, 3 and 0 keep the window, and only 2 has it
+    ''' During a repair, Exit asks first; answers 2, 3 and 0 keep the window, and only 2 has it
     ''' close once the repair ends.
     ''' </summary>
     <Theory>
@@ -78,7 +78,7 @@ Public Class MainFormTests
     End Sub
 
     ''' <summary>
-    ''' J5: About opens the about box, and its close button closes it.
+    ''' About opens the about box, and its close button closes it.
     ''' </summary>
     <Fact>
     Public Sub AboutOpensAndItsCloseButtonClosesIt()

@@ -1,6 +1,6 @@
 Public Class PopupFormTests
     ''' <summary>
-    ''' J7: the close panel, like BeginFadeOut, stops the timeout and fades the pop-up out while it
+    ''' The close panel, like BeginFadeOut, stops the timeout and fades the pop-up out while it
     ''' moves left; it closes nearly transparent and clears MainForm.cmd.
     ''' </summary>
     <Theory>

@@ -3,7 +3,7 @@ Imports Resources = ___zalroto.My.Resources.Resources
 
 Public Class RepairTests
     ''' <summary>
-    ''' J2: with the stand-in commands found, a click on ActionPanel runs the four steps to success.
+    ''' With the stand-in commands found, a click on ActionPanel runs the four steps to success.
     ''' </summary>
     <Fact>
     Public Sub ActionPanelRunsTheRepairToSuccess()
@@ -20,7 +20,7 @@ Public Class RepairTests
     End Sub
 
     ''' <summary>
-    ''' J2: a step whose command cannot start ends the repair in the error state.
+    ''' A step whose command cannot start ends the repair in the error state.
     ''' </summary>
     <Fact>
     Public Sub RepairWhoseCommandCannotStartEndsInError()
