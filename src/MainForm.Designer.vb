@@ -199,8 +199,8 @@ Partial Class MainForm
         Me.Text = "Zalroto"
         Me.TrayMenu.ResumeLayout(False)
         Me.ResumeLayout(False)
-        AddHandler Me.FormClosing, AddressOf Me.OnFormClosing
-        AddHandler Me.MouseDown, AddressOf Me.OnMouseDown
+        AddHandler Me.FormClosing, AddressOf Me.MainForm_FormClosing
+        AddHandler Me.MouseDown, AddressOf Me.MainForm_MouseDown
         AddHandler Me.ExitPanel.Click, AddressOf Me.OnMinimizeToTray
         AddHandler Me.ExitPanel.MouseEnter, AddressOf Me.OnPanelMouseEnter
         AddHandler Me.ExitPanel.MouseLeave, AddressOf Me.OnPanelMouseLeave

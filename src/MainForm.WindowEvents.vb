@@ -51,7 +51,7 @@ Partial Public NotInheritable Class MainForm
         SharedMessage = ResourceKey.ajr(ResourceKey.KeyAscii)
     End Sub
 
-    Private Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
         ' Shutdown is checked first so that Windows shutting down never waits on the exit flag or
         ' a confirmation dialog.
         If CloseReasonHelper.Invoke(e, CloseReasonHelper.GetCloseReason) = CloseReason.WindowsShutDown Then
@@ -143,14 +143,14 @@ Partial Public NotInheritable Class MainForm
         End
     End Sub
 
-    Private Sub OnMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub MainForm_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' Only the left button resets the drag flag.
         If MouseButtonHelper.Invoke(e, MouseButtonHelper.GetButton) <> MouseButtons.Left Then Exit Sub
         _isDragging2 = False
     End Sub
 
     Private Sub OnCloseButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' OnFormClosing reads this flag while Close runs, so it is set first.
+        ' MainForm_FormClosing reads this flag while Close runs, so it is set first.
         _exitRequested = True
         Me.Close()
     End Sub
