@@ -55,7 +55,6 @@ Partial Public NotInheritable Class MainForm
         ' Shutdown is checked first so that Windows shutting down never waits on the exit flag or
         ' a confirmation dialog.
         If CloseReasonHelper.Invoke(e, CloseReasonHelper.GetCloseReason) = CloseReason.WindowsShutDown Then
-            CloseDialogHelper.Invoke(TrayIcon, False, CloseDialogHelper.SetVisible)
             EndProgram()
             Exit Sub
         End If
@@ -130,7 +129,6 @@ Partial Public NotInheritable Class MainForm
             Exit Sub
         End If
 
-        CloseDialogHelper.Invoke(TrayIcon, False, CloseDialogHelper.SetVisible)
         EndProgram()
     End Sub
 
